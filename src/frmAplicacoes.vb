@@ -64,6 +64,7 @@ Public Class frmAplicacoes
             If ValidaDados() Then
                 acc.cadastraAplicacao(txtAplicacao.Text, txtDescricao.Text)
                 MessageBox.Show("Usuário incluido com sucesso.", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                PreencheListView(lvAplicacoes)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -79,6 +80,10 @@ Public Class frmAplicacoes
                 ' deleted.
                 Dim idAplicacao As Integer = Convert.ToInt32(txtAplicacaoID.Text)
                 acc.excluirAplicacao(idAplicacao)
+                PreencheListView(lvAplicacoes)
+                txtAplicacaoID.Clear()
+                txtAplicacao.Clear()
+                txtDescricao.Clear()
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
@@ -111,10 +116,10 @@ Public Class frmAplicacoes
                 txtAplicacao.Text = dados("nome")
                 txtDescricao.Text = dados("descricao")
             End While
-
-            dados.Close()
         Catch e As Exception
             MessageBox.Show(e.Message, "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            dados.Close()
         End Try
     End Sub
 
@@ -125,6 +130,7 @@ Public Class frmAplicacoes
                 ' record instead.
                 acc.alterarAplicacao(txtAplicacao.Text, txtDescricao.Text, Convert.ToInt32(txtAplicacaoID.Text))
                 MessageBox.Show("Usuário atualizado com sucesso.", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                PreencheListView(lvAplicacoes)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)

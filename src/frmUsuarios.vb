@@ -39,6 +39,10 @@ Public Class frmUsuarios
                 MessageBox.Show("Usuário excluido com sucesso.", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 PreencheListView(lvUsuarios)
                 AlternarCoresdeFundo(lvUsuarios, Color.Aqua, Color.LightGreen)
+                txtUsuario.Clear()
+                txtNome.Clear()
+                txtCargo.Clear()
+                txtSenha.Clear()
             Catch ex As Exception
                 MessageBox.Show("Erro ao excluir o usuário.", "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
@@ -138,9 +142,10 @@ Public Class frmUsuarios
                 senhaAtual = CStr(dados("senha"))
                 nomeAtual = CStr(dados("nome"))
             End While
-            dados.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            dados.Close()
         End Try
 
     End Sub
