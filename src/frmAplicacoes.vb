@@ -72,9 +72,9 @@ Public Class frmAplicacoes
     End Sub
 
     Private Sub btnExcluir_Click(sender As System.Object, e As System.EventArgs) Handles btnExcluir.Click
-        Dim x As DialogResult
-        x = MessageBox.Show("Confirma exclusão deste usuário ?", "Confirma Exclusão", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If x = Windows.Forms.DialogResult.Yes Then
+        Dim resp As DialogResult
+        resp = MessageBox.Show("Confirma exclusão deste usuário ?", "Confirma Exclusão", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If resp = Windows.Forms.DialogResult.Yes Then
             Try
                 ' With no row loaded the box is empty, so the conversion throws and nothing is
                 ' deleted.
