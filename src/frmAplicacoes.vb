@@ -31,10 +31,8 @@ Public Class frmAplicacoes
 
             ' Insere novas colunas no controle LiseView
             For Indice = 0 To rs.FieldCount - 1
-                Dim ch As New ColumnHeader
-                ch.Text = rs.GetName(Indice)
                 ' Widths grow by 80 per column: the first is 70, the second 150, the third 230.
-                .Columns.Add(ch.Text, 70 + TamLinha, HorizontalAlignment.Left)
+                .Columns.Add(rs.GetName(Indice), 70 + TamLinha, HorizontalAlignment.Left)
                 TamLinha = TamLinha + 80
             Next
 
@@ -98,9 +96,7 @@ Public Class frmAplicacoes
                 ' message.
                 codigo = Convert.ToInt32(lvAplicacoes.Items(lvAplicacoes.SelectedIndices(0)).Text)
 
-                Dim dados As OleDbDataReader = acc.Procurar(codigo)
-
-                PreencheControles(dados)
+                PreencheControles(acc.Procurar(codigo))
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -66,7 +66,6 @@ Public Class frmUsuarios
 
     Public Sub PreencheListView(ByRef cListView As ListView)
         Dim Itens As ListViewItem
-        Dim Cabecalho As ColumnHeader
         Dim tamcolCod As Integer
         Dim dados As OleDb.OleDbDataReader
         dados = acc.Selecionar
@@ -75,10 +74,8 @@ Public Class frmUsuarios
         ' refill.
         cListView.Clear()
         For x As Short = 0 To dados.FieldCount - 1
-            Cabecalho = New ColumnHeader
-            Cabecalho.Text = dados.GetName(x)
             ' Each column is 30 pixels wider than the previous one: 60, 90, 120 and so on.
-            cListView.Columns.Add(Cabecalho.Text, 60 + tamcolCod, HorizontalAlignment.Left)
+            cListView.Columns.Add(dados.GetName(x), 60 + tamcolCod, HorizontalAlignment.Left)
             tamcolCod = tamcolCod + 30
         Next
 
